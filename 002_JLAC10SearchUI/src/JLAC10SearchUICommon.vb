@@ -91,5 +91,78 @@ Module JLAC10SearchUICommon
 
 #End Region
 
+#Region "共通関数"
+
+   '''<summary>
+   ''' INIファイル(key=value形式、UTF-8)を読み込み、g_INI_File に格納する
+   '''</summary>
+   '''<param name="argIniFilePath">INIファイルのパス</param>
+   '''<returns>成功時は Nothing、失敗時は エラーコードとパス</returns>
+   '''<remarks></remarks>
+   Public Function ReadIniFile(ByVal argIniFilePath As String) As String()
+      Dim arrLines As String()
+      Try
+         arrLines = System.IO.File.ReadAllLines(argIniFilePath, System.Text.Encoding.UTF8)
+      Catch ex As Exception
+         Return New String() {"UE00001", argIniFilePath}
+      End Try
+
+      For Each strLine As String In arrLines
+         Dim intPos As Integer = strLine.IndexOf("=")
+         If intPos > 0 Then
+            g_INI_File(strLine.Substring(0, intPos).Trim) = strLine.Substring(intPos + 1).Trim
+         End If
+      Next
+      Return Nothing
+   End Function
+
+   '''<summary>
+   ''' メッセージを表示する(コードが My.Settings にあればその文言、なければ文字列そのもの)
+   '''</summary>
+   '''<param name="argCode">メッセージコード、またはメッセージ</param>
+   '''<param name="argParam">文言に埋め込むパラメータ</param>
+   '''<remarks></remarks>
+   Public Sub ShowMessage(ByVal argCode As String, ByVal argParam As String)
+      Dim strMessage As String = argCode
+      If argCode IsNot Nothing AndAlso My.Settings.Properties(argCode) IsNot Nothing Then
+         strMessage = String.Format(My.Settings(argCode).ToString, argParam)
+      End If
+      MessageBox.Show(strMessage, g_title)
+   End Sub
+
+   '''<summary>
+   ''' リストアイテムの文字色/背景色を、奇数行・偶数行で切り替えてセットする
+   '''</summary>
+   '''<param name="argListViewItem">リストアイテム</param>
+   '''<param name="argCount">行番号</param>
+   '''<remarks>色は "R,G,B" を分割した配列</remarks>
+   Public Sub SetListViewColor(ByVal argListViewItem As ListViewItem, ByVal argCount As Integer, _
+                               ByVal argOddForeColor As String(), ByVal argOddBackColor As String(), _
+                               ByVal argEvenForeColor As String(), ByVal argEvenBackColor As String())
+      Dim arrForeColor As String() = argEvenForeColor
+      Dim arrBackColor As String() = argEvenBackColor
+      If argCount Mod 2 = 1 Then
+         arrForeColor = argOddForeColor
+         arrBackColor = argOddBackColor
+      End If
+      argListViewItem.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
+      argListViewItem.BackColor = Color.FromArgb(CInt(arrBackColor(0)), CInt(arrBackColor(1)), CInt(arrBackColor(2)))
+   End Sub
+
+   '''<summary>
+   ''' 入れ子になったコンテナをたどり、フォーカスのあるコントロールを返す
+   '''</summary>
+   '''<param name="argControl">フォームのアクティブコントロール</param>
+   '''<remarks></remarks>
+   Public Function getActiveControl(ByVal argControl As Control) As Control
+      Dim ctrl As Control = argControl
+      Do While TypeOf ctrl Is ContainerControl AndAlso CType(ctrl, ContainerControl).ActiveControl IsNot Nothing
+         ctrl = CType(ctrl, ContainerControl).ActiveControl
+      Loop
+      Return ctrl
+   End Function
+
+#End Region
+
 
 End Module
