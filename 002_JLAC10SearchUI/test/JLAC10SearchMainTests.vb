@@ -44,12 +44,16 @@ Public Class JLAC10SearchMainTests
         End Try
     End Sub
 
-    ''' <summary>action の間に出たメッセージボックスの文言を集めて閉じる</summary>
-    Private Shared Function Messages(ByVal action As Action) As List(Of String)
+    ''' <summary>action の間に出たメッセージボックスの文言を集めて閉じる(ほかのダイアログは dialog に渡す)</summary>
+    Private Shared Function Messages(ByVal action As Action, Optional ByVal dialog As Action(Of Form) = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         WithModal(action, Sub(f)
-                              texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                              f.Close()
+                              If f.GetType().Name = "MessageBoxForm" Then
+                                  texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                  f.Close()
+                              Else
+                                  dialog(f)
+                              End If
                           End Sub)
         Return texts
     End Function
@@ -75,18 +79,11 @@ Public Class JLAC10SearchMainTests
 
     ''' <summary>保存ダイアログにファイル名を入れて保存を押す</summary>
     Private Shared Function SaveCsv(ByVal main As JLAC10Search_Main, ByVal fileName As String) As List(Of String)
-        Dim texts As New List(Of String)
-        WithModal(Sub() main.MenuItemCsvOut.PerformClick(),
-                  Sub(f)
-                      If f.GetType().Name = "MessageBoxForm" Then
-                          texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                          f.Close()
-                      Else
-                          f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                          f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-                      End If
-                  End Sub)
-        Return texts
+        Return Messages(Sub() main.MenuItemCsvOut.PerformClick(),
+                        Sub(f)
+                            f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                            f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                        End Sub)
     End Function
 
     <Fact>
