@@ -257,8 +257,7 @@ namespace JLAC10SearchLib
 				return null;
 			}
 
-			// Clone copies only the table schema, so the returned table has no rows.
-			return (JLAC10MasterDataSet.JLAC10MasterDataTable)g_JLAC10MasterDataSet.JLAC10Master.Clone( );
+			return (JLAC10MasterDataSet.JLAC10MasterDataTable)g_JLAC10MasterDataSet.JLAC10Master.Copy( );
 		}
 
 
@@ -279,7 +278,7 @@ namespace JLAC10SearchLib
 				return null;
 			}
 
-			return (JLAC10IndexDataSet.JLAC10IndexDataTable)g_IndexMasterDataSet.JLAC10Index.Clone( );
+			return (JLAC10IndexDataSet.JLAC10IndexDataTable)g_IndexMasterDataSet.JLAC10Index.Copy( );
 		}
 
 

@@ -63,8 +63,10 @@ namespace JLAC10SearchLib.Tests
 			DataTable index = logic.GetJLAC10MasterIndexAll();
 			Assert.Equal("JLAC10Master", master.TableName);
 			Assert.Null(master.DataSet);
+			Assert.Equal(1, master.Rows.Count);
 			Assert.Equal("JLAC10Index", index.TableName);
 			Assert.Null(index.DataSet);
+			Assert.Equal(1, index.Rows.Count);
 		}
 
 		[Fact]
