@@ -46,14 +46,6 @@ Public Class JLAC10Search_Main
         g_INI_File = New Dictionary(Of String, String)
         g_SplashErrorCode = ReadIniFile(strIniFilePath)
 
-        ' A non-Nothing code means the ini could not be read, so the form closes before any
-        ' control reads g_INI_File.
-        If (g_SplashErrorCode IsNot Nothing) Then
-            Me.Close()
-            Me.Dispose()
-            Exit Sub
-        End If
-
         '# ユーザ定義データのためのエラーチェック
         If (g_SplashErrorCode IsNot Nothing) Then
             If (g_SplashErrorCode.Length > 1) Then
@@ -163,6 +155,7 @@ Public Class JLAC10Search_Main
             Me.Cursor = Cursors.Arrow
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             ShowMessage(ex.Message, Nothing)
             Exit Sub
 

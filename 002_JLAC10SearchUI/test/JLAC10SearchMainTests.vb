@@ -107,7 +107,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U1_MissingMasterFile_ShowsLE00001AndClosesTheWindow()
+    Public Sub U1_MissingIniOrMasterFile_ShowsTheMessageAndClosesTheWindow()
         Dim ini As String = Path.Combine(m_Dir, "JLAC10UI.ini")
         Dim original As String = File.ReadAllText(ini)
         Dim main As JLAC10Search_Main = Nothing
@@ -115,6 +115,11 @@ Public Class JLAC10SearchMainTests
             File.WriteAllText(ini, original.Replace("臨床検査XML=JLAC10_Master.xml", "臨床検査XML=missing.xml"))
             Dim texts As List(Of String) = Messages(Sub() main = Started())
             Assert.Equal("JLAC10マスターファイルが見つかりません。", texts.First())
+            Assert.True(main.IsDisposed OrElse Not main.Visible)
+
+            File.Delete(ini)
+            texts = Messages(Sub() main = Started())
+            Assert.StartsWith("設定ファイル(", texts.Single())
             Assert.True(main.IsDisposed OrElse Not main.Visible)
         Finally
             File.WriteAllText(ini, original)
