@@ -41,7 +41,7 @@ Public Class JLAC10Search_Main
     Private Sub JLAC10Search_Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '# iniファイルを読み込む
-        Dim strIniFilePath As String = My.Application.Info.DirectoryPath & "\JLAC10UI.ini"
+        Dim strIniFilePath As String = My.Application.Info.DirectoryPath & "\" & JLAC10SearchUIConstant.INI_FILE
         ' A fresh dictionary is created on every load, and all later lookups read from it.
         g_INI_File = New Dictionary(Of String, String)
         g_SplashErrorCode = ReadIniFile(strIniFilePath)
@@ -213,7 +213,7 @@ Public Class JLAC10Search_Main
             End If
 
             '前とソートする列が違っていれば現在ソートされている列をもとの名前に戻す
-            If m_CurrentColumn > -1 Then
+            If m_CurrentColumn > JLAC10SearchUIConstant.CURRENT_COLUMN_INIT_VAL Then
                 Me.ListViewSearchResult.Columns(m_CurrentColumn).Text = g_JLAC10ResultColumnName(m_CurrentColumn)
             End If
 
@@ -705,7 +705,7 @@ Public Class JLAC10Search_Main
     Private Sub MenuItemHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemHelp.Click
         ' The value 1 is the Win32 normal show command. A missing "ソフトウェアヘルプファイル" key makes the
         ' dictionary throw.
-        shellExecute(0, "open", g_INI_File("ソフトウェアヘルプファイル"), "", "", 1)
+        shellExecute(0, "open", g_INI_File(JLAC10SearchUIConstant.INI_KEY_SOFTWARE_HELP_FILE), "", "", 1)
     End Sub
 
     ''' <summary>
@@ -744,7 +744,7 @@ Public Class JLAC10Search_Main
     ''' <remarks></remarks>
     Private Sub InitVariable()
         ' The value -1 means no column is sorted, and both InitArea and ColumnClick test for it.
-        m_CurrentColumn = -1
+        m_CurrentColumn = JLAC10SearchUIConstant.CURRENT_COLUMN_INIT_VAL
         m_SortFlag = False
         m_Sel_SearchKeyword = False
         m_Sel_JLAC10Cd1 = False
@@ -778,66 +778,66 @@ Public Class JLAC10Search_Main
         Me.Text = g_title
         ' "検索条件上限数" is the same limit that CheckKeyWord enforces. A missing key here or below
         ' makes the dictionary throw, and Load reports it as a message.
-        Me.GroupSearch.Text = String.Format("検索(ｷｰﾜｰﾄﾞはｽﾍﾟｰｽで区切って{0}個まで指定可能)", g_INI_File("検索条件上限数"))
+        Me.GroupSearch.Text = String.Format(JLAC10SearchUIConstant.GROUP_SEARCH_TEXT, g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_CONDITION_MAXIMUM))
 
         '#検索結果リストの列幅の設置と列見出しの文字をセット
-        g_JLAC10ResultColumnSize(0) = Convert.ToInt32(g_INI_File("検索結果リストセル幅1"))
+        g_JLAC10ResultColumnSize(0) = Convert.ToInt32(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_CELL_WIDTH1))
         ListViewSearchResult.Columns(0).Width = g_JLAC10ResultColumnSize(0)
-        g_JLAC10ResultColumnSize(1) = Convert.ToInt32(g_INI_File("検索結果リストセル幅2"))
+        g_JLAC10ResultColumnSize(1) = Convert.ToInt32(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_CELL_WIDTH2))
         ListViewSearchResult.Columns(1).Width = g_JLAC10ResultColumnSize(1)
-        g_JLAC10ResultColumnSize(2) = Convert.ToInt32(g_INI_File("検索結果リストセル幅3"))
+        g_JLAC10ResultColumnSize(2) = Convert.ToInt32(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_CELL_WIDTH3))
         ListViewSearchResult.Columns(2).Width = g_JLAC10ResultColumnSize(2)
-        g_JLAC10ResultColumnSize(3) = Convert.ToInt32(g_INI_File("検索結果リストセル幅4"))
+        g_JLAC10ResultColumnSize(3) = Convert.ToInt32(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_CELL_WIDTH4))
         ListViewSearchResult.Columns(3).Width = g_JLAC10ResultColumnSize(3)
-        g_JLAC10ResultColumnSize(4) = Convert.ToInt32(g_INI_File("検索結果リストセル幅5"))
+        g_JLAC10ResultColumnSize(4) = Convert.ToInt32(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_CELL_WIDTH5))
         ListViewSearchResult.Columns(4).Width = g_JLAC10ResultColumnSize(4)
-        g_JLAC10ResultColumnSize(5) = Convert.ToInt32(g_INI_File("検索結果リストセル幅6"))
+        g_JLAC10ResultColumnSize(5) = Convert.ToInt32(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_CELL_WIDTH6))
         ListViewSearchResult.Columns(5).Width = g_JLAC10ResultColumnSize(5)
 
-        ListViewSearchResult.Columns(0).Text = g_INI_File("検索結果タイトル1")
-        ListViewSearchResult.Columns(1).Text = g_INI_File("検索結果タイトル2")
-        ListViewSearchResult.Columns(2).Text = g_INI_File("検索結果タイトル3")
-        ListViewSearchResult.Columns(3).Text = g_INI_File("検索結果タイトル4")
-        ListViewSearchResult.Columns(4).Text = g_INI_File("検索結果タイトル5")
-        ListViewSearchResult.Columns(5).Text = g_INI_File("検索結果タイトル6")
+        ListViewSearchResult.Columns(0).Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE1)
+        ListViewSearchResult.Columns(1).Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE2)
+        ListViewSearchResult.Columns(2).Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE3)
+        ListViewSearchResult.Columns(3).Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE4)
+        ListViewSearchResult.Columns(4).Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE5)
+        ListViewSearchResult.Columns(5).Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE6)
 
         ' These names are kept so a sort arrow can later be removed by restoring the plain header.
-        g_JLAC10ResultColumnName(0) = g_INI_File("検索結果タイトル1")
-        g_JLAC10ResultColumnName(1) = g_INI_File("検索結果タイトル2")
-        g_JLAC10ResultColumnName(2) = g_INI_File("検索結果タイトル3")
-        g_JLAC10ResultColumnName(3) = g_INI_File("検索結果タイトル4")
-        g_JLAC10ResultColumnName(4) = g_INI_File("検索結果タイトル5")
-        g_JLAC10ResultColumnName(5) = g_INI_File("検索結果タイトル6")
+        g_JLAC10ResultColumnName(0) = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE1)
+        g_JLAC10ResultColumnName(1) = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE2)
+        g_JLAC10ResultColumnName(2) = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE3)
+        g_JLAC10ResultColumnName(3) = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE4)
+        g_JLAC10ResultColumnName(4) = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE5)
+        g_JLAC10ResultColumnName(5) = g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_TITLE6)
 
 
         '# 索引用語リストの列幅の設置と列見出しの文字をセット
-        g_IndexResultColumnSize(0) = Convert.ToInt32(g_INI_File("索引用語リストセル幅1"))
+        g_IndexResultColumnSize(0) = Convert.ToInt32(g_INI_File(JLAC10SearchUIConstant.INI_KEY_INDEX_LIST_CELL_WIDTH1))
         ListViewIndexResult.Columns(0).Width = g_IndexResultColumnSize(0)
 
         ' Only the exact value "1" turns grid lines on, and any other value turns them off.
-        If g_INI_File("検索結果リストGrid表示") = "1" Then
+        If g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_GRID_DISPLAY) = JLAC10SearchUIConstant.LIST_VIEW_DISPLAY_ON Then
             ListViewSearchResult.GridLines = True
         Else
             ListViewSearchResult.GridLines = False
         End If
 
-        If g_INI_File("索引用語リストGrid表示") = "1" Then
+        If g_INI_File(JLAC10SearchUIConstant.INI_KEY_INDEX_LIST_GRID_DISPLAY) = JLAC10SearchUIConstant.LIST_VIEW_DISPLAY_ON Then
             ListViewIndexResult.GridLines = True
         Else
             ListViewIndexResult.GridLines = False
         End If
 
         '分類詳細のラベル
-        LabelJLAC10.Text = g_INI_File("分類詳細JLAC10ラベル")
-        LabelKensa.Text = g_INI_File("分類詳細検査項目ラベル")
-        LabelBunsekiMono.Text = g_INI_File("分類詳細分析物ラベル")
-        LabelSikibetu.Text = g_INI_File("分類詳細識別ラベル")
-        LabelZairyo.Text = g_INI_File("分類詳細材料ラベル")
-        LabelSokuteiHo.Text = g_INI_File("分類詳細測定法ラベル")
-        LabelKekkaSikibetu.Text = g_INI_File("分類詳細結果識別ラベル")
-        LabelTani.Text = g_INI_File("分類詳細単位ラベル")
-        LabelCode1.Text = g_INI_File("分類詳細コード1ラベル")
-        LabelCode2.Text = g_INI_File("分類詳細コード2ラベル")
+        LabelJLAC10.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_JLAC10_LABEL)
+        LabelKensa.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KENSA_LABEL)
+        LabelBunsekiMono.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_BUNSEKIMONO_LABEL)
+        LabelSikibetu.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SIKIBETU_LABEL)
+        LabelZairyo.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_ZAIRYO_LABEL)
+        LabelSokuteiHo.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SOKUTEIHO_LABEL)
+        LabelKekkaSikibetu.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KEKKA_SIKIBETU_LABEL)
+        LabelTani.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_TANI_LABEL)
+        LabelCode1.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE1_LABEL)
+        LabelCode2.Text = g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE2_LABEL)
 
         '# この画面のフォント色設定
         '分類詳細内の文字色/背景色表示
@@ -845,69 +845,69 @@ Public Class JLAC10Search_Main
         ' Colors are "R,G,B" in decimal, for example "255,255,192". Fewer than three parts raise
         ' an index error, and a part outside 0-255 makes FromArgb throw. Either one ends Load's
         ' Try with a message.
-        Dim arrForeColor As String() = Split(g_INI_File("分類詳細JLAC101ForeColor"), ",")
+        Dim arrForeColor As String() = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_JLAC101_FORE_COLOR), ",")
         TextBoxJLAC10Cd1.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細JLAC101BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_JLAC101_BACK_COLOR), ",")
         TextBoxJLAC10Cd1.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細JLAC102ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_JLAC102_FORE_COLOR), ",")
         TextBoxJLAC10Cd2.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細JLAC102BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_JLAC102_BACK_COLOR), ",")
         TextBoxJLAC10Cd2.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細検査項目ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KENSA_FORE_COLOR), ",")
         TextBoxJLAC10Nm.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細検査項目BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KENSA_BACK_COLOR), ",")
         TextBoxJLAC10Nm.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細分析物ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_BUNSEKIMONO_FORE_COLOR), ",")
         TextBoxBunsekiMonoCd.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
         TextBoxBunsekiMonoNm.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細分析物BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_BUNSEKIMONO_BACK_COLOR), ",")
         TextBoxBunsekiMonoCd.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
         TextBoxBunsekiMonoNm.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細識別ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SIKIBETU_FORE_COLOR), ",")
         TextBoxSikibetuCd.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
         TextBoxSikibetuNm.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細識別BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SIKIBETU_BACK_COLOR), ",")
         TextBoxSikibetuCd.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
         TextBoxSikibetuNm.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細材料ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_ZAIRYO_FORE_COLOR), ",")
         TextBoxZairyoCd.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
         TextBoxZairyoNm.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細材料BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_ZAIRYO_BACK_COLOR), ",")
         TextBoxZairyoCd.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
         TextBoxZairyoNm.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細測定法ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SOKUTEIHO_FORE_COLOR), ",")
         TextBoxSokuteiHoCd.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
         TextBoxSokuteiHoNm.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細測定法BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SOKUTEIHO_BACK_COLOR), ",")
         TextBoxSokuteiHoCd.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
         TextBoxSokuteiHoNm.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細結果識別ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KEKKA_SIKIBETU_FORE_COLOR), ",")
         TextBoxKekkaSikibetuCd.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
         TextBoxKekkaSikibetuNm.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細結果識別BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KEKKA_SIKIBETU_BACK_COLOR), ",")
         TextBoxKekkaSikibetuCd.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
         TextBoxKekkaSikibetuNm.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細単位ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_TANI_FORE_COLOR), ",")
         TextBoxTani.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細単位BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_TANI_BACK_COLOR), ",")
         TextBoxTani.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細コード1ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE1_FORE_COLOR), ",")
         TextBoxCode1.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細コード1BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE1_BACK_COLOR), ",")
         TextBoxCode1.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
-        arrForeColor = Split(g_INI_File("分類詳細コード2ForeColor"), ",")
+        arrForeColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE2_FORE_COLOR), ",")
         TextBoxCode2.ForeColor = Color.FromArgb(CInt(arrForeColor(0)), CInt(arrForeColor(1)), CInt(arrForeColor(2)))
-        arrColor = Split(g_INI_File("分類詳細コード2BackColor"), ",")
+        arrColor = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE2_BACK_COLOR), ",")
         TextBoxCode2.BackColor = Color.FromArgb(CInt(arrColor(0)), CInt(arrColor(1)), CInt(arrColor(2)))
 
 
@@ -919,7 +919,7 @@ Public Class JLAC10Search_Main
         Me.TextBoxSearchKeyword.Focus()
 
         '# JLAC10Logicクラス　初期処理
-        Dim bolResult As Boolean = g_JLAC10Logic.Init(g_INI_File("臨床検査XML"), g_INI_File("索引用語XML"))
+        Dim bolResult As Boolean = g_JLAC10Logic.Init(g_INI_File(JLAC10SearchUIConstant.INI_KEY_RINSYO_XML), g_INI_File(JLAC10SearchUIConstant.INI_KEY_INDEX_XML))
         ' The form is topmost only while the message is up, and then it closes.
         If bolResult = False Then
             Me.TopMost = True
@@ -963,7 +963,7 @@ Public Class JLAC10Search_Main
     ''' <remarks></remarks>
     Private Sub GetJLAC10(ByVal argKeyWord As String)
         '# 1）条件チェック
-        If CheckKeyWord(argKeyWord) = 1 Then
+        If CheckKeyWord(argKeyWord) = JLAC10SearchUIConstant.RETERR Then
             ' CheckKeyWord returns 1 only after it has shown its own message, and the current list
             ' and details are left untouched.
             Exit Sub
@@ -993,7 +993,7 @@ Public Class JLAC10Search_Main
         End If
 
         '検索結果をセット
-        intMaxSearchCount = CInt(g_INI_File("最大検索件数"))
+        intMaxSearchCount = CInt(g_INI_File(JLAC10SearchUIConstant.INI_KEY_MAX_SEARCH_COUNT))
 
         ' With more rows than the cap, the status shows both the total and the cap, and only the
         ' first intMaxSearchCount rows are listed.
@@ -1031,7 +1031,7 @@ Public Class JLAC10Search_Main
         If Trim(argKeyWord).Length = 0 Then
             TextBoxSearchKeyword.Focus()
             ShowMessage("UE10001", Nothing)
-            Return 1
+            Return JLAC10SearchUIConstant.RETERR
         End If
 
         ' 内部カタカナに置き換え
@@ -1048,20 +1048,20 @@ Public Class JLAC10Search_Main
         Dim arrKeyWord() As String
         ' After trimming and collapsing, n spaces mean n+1 keywords. For example, "a b c" counts
         ' as 3 and is rejected when the limit is 2.
-        arrKeyWord = Split(argKeyWord, " ")
+        arrKeyWord = Split(argKeyWord, JLAC10SearchUIConstant.SEARCH_KEYWORD_SPLIT_CHAR)
 
         '3)検索条件の数が上限数(g_INI_File("検索条件上限")を超えていたらエラー
         Dim KeyWordLimit As Integer
         ' CInt throws if the ini value is not numeric, and the caller's Catch shows that as a
         ' message.
-        KeyWordLimit = CInt(g_INI_File("検索条件上限数"))
+        KeyWordLimit = CInt(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_CONDITION_MAXIMUM))
         If arrKeyWord.Length > KeyWordLimit Then
             TextBoxSearchKeyword.Focus()
             ShowMessage("UE10003", KeyWordLimit.ToString)
-            Return 1
+            Return JLAC10SearchUIConstant.RETERR
         End If
 
-        Return 0
+        Return JLAC10SearchUIConstant.RETOK
     End Function
 
     ''' <summary>
@@ -1074,7 +1074,7 @@ Public Class JLAC10Search_Main
         ListViewSearchResult.Items.Clear()
         ' The list is emptied, so the header of the last sorted column loses its arrow too.
         ' Clearing g_JLAC10Result below makes CSV export refuse until a search returns a result.
-        If m_CurrentColumn > -1 Then
+        If m_CurrentColumn > JLAC10SearchUIConstant.CURRENT_COLUMN_INIT_VAL Then
             ListViewSearchResult.Columns(m_CurrentColumn).Text = g_JLAC10ResultColumnName(m_CurrentColumn)
         End If
 
@@ -1170,10 +1170,10 @@ Public Class JLAC10Search_Main
     Private Sub SetListViewSearchColor(ByVal argListViewItem As ListViewItem, ByVal argCount As Integer)
 
         Dim _
-           arrOddForeColor As String() = Split(g_INI_File("検索結果リスト奇数行ForeColor"), ","), _
-           arrOddBackColor As String() = Split(g_INI_File("検索結果リスト奇数行BackColor"), ","), _
-           arrEvenForeColor As String() = Split(g_INI_File("検索結果リスト偶数行ForeColor"), ","), _
-           arrEvenBackColor As String() = Split(g_INI_File("検索結果リスト偶数行BackColor"), ",")
+           arrOddForeColor As String() = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_ODD_NUM_ROW_FORE_COLOR), ","), _
+           arrOddBackColor As String() = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_ODD_NUM_ROW_BACK_COLOR), ","), _
+           arrEvenForeColor As String() = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_EVEN_NUM_ROW_FORE_COLOR), ","), _
+           arrEvenBackColor As String() = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_SEARCH_LIST_EVEN_NUM_ROW_BACK_COLOR), ",")
 
         SetListViewColor(argListViewItem, argCount, arrOddForeColor, arrOddBackColor, _
                             arrEvenForeColor, arrEvenBackColor)
@@ -1309,10 +1309,10 @@ Public Class JLAC10Search_Main
     Private Sub SetListViewIndexColor(ByVal argListViewItem As ListViewItem, ByVal argCount As Integer)
 
         Dim _
-           arrOddForeColor As String() = Split(g_INI_File("索引用語リスト奇数行ForeColor"), ","), _
-           arrOddBackColor As String() = Split(g_INI_File("索引用語リスト奇数行BackColor"), ","), _
-           arrEvenForeColor As String() = Split(g_INI_File("索引用語リスト偶数行ForeColor"), ","), _
-           arrEvenBackColor As String() = Split(g_INI_File("索引用語リスト偶数行BackColor"), ",")
+           arrOddForeColor As String() = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_INDEX_LIST_ODD_NUM_ROW_FORE_COLOR), ","), _
+           arrOddBackColor As String() = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_INDEX_LIST_ODD_NUM_ROW_BACK_COLOR), ","), _
+           arrEvenForeColor As String() = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_INDEX_LIST_EVEN_NUM_ROW_FORE_COLOR), ","), _
+           arrEvenBackColor As String() = Split(g_INI_File(JLAC10SearchUIConstant.INI_KEY_INDEX_LIST_EVEN_NUM_ROW_BACK_COLOR), ",")
 
         SetListViewColor(argListViewItem, argCount, arrOddForeColor, arrOddBackColor, _
                             arrEvenForeColor, arrEvenBackColor)
@@ -1454,27 +1454,27 @@ Public Class JLAC10Search_Main
         sr = New System.IO.StreamWriter(fs, System.Text.Encoding.UTF8)
 
         '# CSVヘッダー書き込み(項目名)
-        strLine.Append(vbTab & g_INI_File("分類詳細検査項目ラベル"))
-        strLine.Append(vbTab & g_INI_File("分類詳細分析物ラベル") & "コード")
-        strLine.Append(vbTab & g_INI_File("分類詳細分析物ラベル"))
-        strLine.Append(vbTab & g_INI_File("分類詳細識別ラベル") & "コード")
-        strLine.Append(vbTab & g_INI_File("分類詳細識別ラベル"))
-        strLine.Append(vbTab & g_INI_File("分類詳細材料ラベル") & "コード")
-        strLine.Append(vbTab & g_INI_File("分類詳細材料ラベル"))
-        strLine.Append(vbTab & g_INI_File("分類詳細測定法ラベル") & "コード")
-        strLine.Append(vbTab & g_INI_File("分類詳細測定法ラベル"))
-        strLine.Append(vbTab & g_INI_File("分類詳細結果識別ラベル") & "コード")
-        strLine.Append(vbTab & g_INI_File("分類詳細結果識別ラベル"))
-        strLine.Append(vbTab & g_INI_File("分類詳細単位ラベル"))
-        strLine.Append(vbTab & g_INI_File("分類詳細コード1ラベル"))
-        strLine.Append(vbTab & g_INI_File("分類詳細コード2ラベル"))
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KENSA_LABEL))
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_BUNSEKIMONO_LABEL) & "コード")
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_BUNSEKIMONO_LABEL))
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SIKIBETU_LABEL) & "コード")
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SIKIBETU_LABEL))
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_ZAIRYO_LABEL) & "コード")
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_ZAIRYO_LABEL))
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SOKUTEIHO_LABEL) & "コード")
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SOKUTEIHO_LABEL))
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KEKKA_SIKIBETU_LABEL) & "コード")
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KEKKA_SIKIBETU_LABEL))
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_TANI_LABEL))
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE1_LABEL))
+        strLine.Append(vbTab & g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE2_LABEL))
 
         ' The header starts with a tab, leaving the first field blank above the 17-digit code. The
         ' header and each record both have 15 tab-separated fields.
         sr.Write(strLine.ToString)
 
         ' CSV書き込み
-        Dim maxCnt As Integer = CInt(g_INI_File("最大検索件数"))
+        Dim maxCnt As Integer = CInt(g_INI_File(JLAC10SearchUIConstant.INI_KEY_MAX_SEARCH_COUNT))
         Dim lineCount As Integer = 0    '出力したレコードのカウント
         For Each dr As DataRow In g_JLAC10Result
 
@@ -1527,30 +1527,30 @@ Public Class JLAC10Search_Main
 
         ' Each line is label TAB value CRLF, with code and name pairs sharing one line with two
         ' tabs. With no row selected, the labels are still copied with empty values.
-        strCopyString.Append(g_INI_File("分類詳細JLAC10ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_JLAC10_LABEL))
         strCopyString.Append(vbTab & TextBoxJLAC10Cd1.Text & TextBoxJLAC10Cd2.Text & vbCrLf)
-        strCopyString.Append(g_INI_File("分類詳細検査項目ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KENSA_LABEL))
         strCopyString.Append(vbTab & TextBoxJLAC10Nm.Text & vbCrLf)
-        strCopyString.Append(g_INI_File("分類詳細分析物ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_BUNSEKIMONO_LABEL))
         strCopyString.Append(vbTab & TextBoxBunsekiMonoCd.Text)
         strCopyString.Append(vbTab & TextBoxBunsekiMonoNm.Text & vbCrLf)
-        strCopyString.Append(g_INI_File("分類詳細識別ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SIKIBETU_LABEL))
         strCopyString.Append(vbTab & TextBoxSikibetuCd.Text)
         strCopyString.Append(vbTab & TextBoxSikibetuNm.Text & vbCrLf)
-        strCopyString.Append(g_INI_File("分類詳細材料ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_ZAIRYO_LABEL))
         strCopyString.Append(vbTab & TextBoxZairyoCd.Text)
         strCopyString.Append(vbTab & TextBoxZairyoNm.Text & vbCrLf)
-        strCopyString.Append(g_INI_File("分類詳細測定法ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_SOKUTEIHO_LABEL))
         strCopyString.Append(vbTab & TextBoxSokuteiHoCd.Text)
         strCopyString.Append(vbTab & TextBoxSokuteiHoNm.Text & vbCrLf)
-        strCopyString.Append(g_INI_File("分類詳細結果識別ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_KEKKA_SIKIBETU_LABEL))
         strCopyString.Append(vbTab & TextBoxKekkaSikibetuCd.Text)
         strCopyString.Append(vbTab & TextBoxKekkaSikibetuNm.Text & vbCrLf)
-        strCopyString.Append(g_INI_File("分類詳細単位ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_TANI_LABEL))
         strCopyString.Append(vbTab & TextBoxTani.Text & vbCrLf)
-        strCopyString.Append(g_INI_File("分類詳細コード1ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE1_LABEL))
         strCopyString.Append(vbTab & TextBoxCode1.Text & vbCrLf)
-        strCopyString.Append(g_INI_File("分類詳細コード2ラベル"))
+        strCopyString.Append(g_INI_File(JLAC10SearchUIConstant.INI_KEY_DETAILS_CODE2_LABEL))
         strCopyString.Append(vbTab & TextBoxCode2.Text & vbCrLf)
 
 
