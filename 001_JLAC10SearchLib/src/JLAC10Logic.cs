@@ -139,26 +139,26 @@ namespace JLAC10SearchLib
 			strSearchWhere = strSearchWhere.Substring(0, strSearchWhere.Length - 3);
 
 			// 選択
-			JLAC10IndexDataSet.検索用索引用語Row[] drions = (JLAC10IndexDataSet.検索用索引用語Row[])g_IndexMasterDataSet.検索用索引用語.Select(strSearchWhere);
+			JLAC10IndexDataSet.検索用索引用語Row[] drIndexTerms = (JLAC10IndexDataSet.検索用索引用語Row[])g_IndexMasterDataSet.検索用索引用語.Select(strSearchWhere);
 
 			// No match is not treated as a failure here: an empty table is returned with LE10002
 			// set, unlike the null returned when initialization is missing.
-			if(drions.Length == 0)
+			if(drIndexTerms.Length == 0)
 			{
 				g_ErrorCode = "LE10002";
 				return ret;
 			}
 
-			for(int i=0; i < drions.Length; i++)
+			for(int i=0; i < drIndexTerms.Length; i++)
 			{
 				// An index term reaches its 17-digit code through two parent relations; several
 				// matching terms under one code are collapsed by the hashtable below.
-				JLAC10IndexDataSet.JLAC10IndexMasterSearchItemsRow drions1 = (JLAC10IndexDataSet.JLAC10IndexMasterSearchItemsRow)drions[i].GetParentRow(g_IndexMasterDataSet.Relations["JLAC10IndexMasterSearchItems_検索用索引用語"]);
-				JLAC10IndexDataSet.JLAC10IndexMasterDatasRow   drions2 = (JLAC10IndexDataSet.JLAC10IndexMasterDatasRow)  drions1.GetParentRow(g_IndexMasterDataSet.Relations["JLAC10IndexMasterDatas_JLAC10IndexMasterSearchItems"]);
+				JLAC10IndexDataSet.JLAC10IndexMasterSearchItemsRow drSearchItem = (JLAC10IndexDataSet.JLAC10IndexMasterSearchItemsRow)drIndexTerms[i].GetParentRow(g_IndexMasterDataSet.Relations["JLAC10IndexMasterSearchItems_検索用索引用語"]);
+				JLAC10IndexDataSet.JLAC10IndexMasterDatasRow   drIndexData = (JLAC10IndexDataSet.JLAC10IndexMasterDatasRow)  drSearchItem.GetParentRow(g_IndexMasterDataSet.Relations["JLAC10IndexMasterDatas_JLAC10IndexMasterSearchItems"]);
 
-				if( hs.ContainsKey(drions2.JLAC10コード17桁) == false )
+				if( hs.ContainsKey(drIndexData.JLAC10コード17桁) == false )
 				{
-					hs.Add(drions2.JLAC10コード17桁, drions2.JLAC10コード17桁);
+					hs.Add(drIndexData.JLAC10コード17桁, drIndexData.JLAC10コード17桁);
 				}
 			}
 
@@ -232,7 +232,7 @@ namespace JLAC10SearchLib
 			// text.
 			foreach(DataRow drsort in drJLACind.Select(null, "索引用語_Column")) 
 			{
-				drJLACsort.ImportRow((JLAC10MasterDataSet.索引用語Row)drsort);
+				drJLACsort.ImportRow(drsort);
 			}
 
 			return drJLACsort;

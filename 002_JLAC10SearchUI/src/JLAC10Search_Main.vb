@@ -1403,11 +1403,10 @@ Public Class JLAC10Search_Main
         ''# CSV出力先ファイルの選択
         '# ファイル出力先の選択を行う
         SaveFileDialog.FileName = ""
-        Dim dlgResult As DialogResult
         Dim csvOutFile As String
         ' FileName was emptied just before, so an empty name after the dialog means Cancel. The
         ' dialog result itself is not checked.
-        dlgResult = SaveFileDialog.ShowDialog()
+        SaveFileDialog.ShowDialog()
         csvOutFile = SaveFileDialog.FileName
         '# キャンセルを押した場合は処理を行わない
         If csvOutFile = "" Then

@@ -3,7 +3,7 @@ Option Strict On
 
 Public Class JLAC10Search_Splash
 
-    Private Sub JACL10Search_Splash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub JLAC10Search_Splash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '前処理（スプラッシュ画面更新等）
         g_title = "Ｊラッコ Ver.1.0.0.0"
 
