@@ -8,7 +8,7 @@ using Xunit;
 namespace JLAC10SearchLib.Tests
 {
 	/// <summary>
-	/// JLAC10Logic / JLAC10Utility の各ジョブを、出荷しているサンプルマスターで確かめる。
+	/// JLAC10Logic / JLAC10Utility の各機能を、出荷しているサンプルマスターで確かめる。
 	/// エラーコードと初期化フラグは static なので、テストはこのクラス 1 つに置いて順に走らせる。
 	/// </summary>
 	public class JLAC10LogicTests
@@ -29,7 +29,7 @@ namespace JLAC10SearchLib.Tests
 		}
 
 		[Fact]
-		public void L1_Init_LoadsBothFilesAndReportsAMissingOne()
+		public void Init_LoadsBothFilesAndReportsAMissingOne()
 		{
 			Assert.True(new JLAC10Logic().Init(MST, IDX));
 			Assert.Equal("", JLAC10Logic.GetLastErrorCode());
@@ -40,7 +40,7 @@ namespace JLAC10SearchLib.Tests
 		}
 
 		[Fact]
-		public void L2_Search_ReturnsMasterRowsSortedByAnalyteResultTypeMaterial()
+		public void Search_ReturnsMasterRowsSortedByAnalyteResultTypeMaterial()
 		{
 			JLAC10MasterDataSet.JLAC10MasterDatasDataTable result = Loaded().JLAC10Search("グルコース");
 			Assert.Equal(new[] { "3D010000000119201", "3D010000002219201", "3D010000000131011" },
@@ -49,14 +49,14 @@ namespace JLAC10SearchLib.Tests
 		}
 
 		[Fact]
-		public void L3_GetIndexes_ReturnsTheCodesTermsSortedByText()
+		public void GetIndexes_ReturnsTheCodesTermsSortedByText()
 		{
 			string[] terms = Loaded().GetJLAC10Indexes("3B045000002327101").Rows.Cast<DataRow>().Select(r => r[0].ToString()).ToArray();
 			Assert.Equal(new[] { "ALT", "ALT(GPT)", "ALT(GPT)・血清・可視吸光光度法(JSCC標準化対応法)・測定値", "GPT", "アラニンアミノトランスフェラーゼ" }, terms);
 		}
 
 		[Fact]
-		public void L4_MasterAllAndIndexAll_ReturnCopiesOfTheTables()
+		public void MasterAllAndIndexAll_ReturnCopiesOfTheTables()
 		{
 			JLAC10Logic logic = Loaded();
 			DataTable master = logic.GetJLAC10MasterAll();
@@ -70,13 +70,13 @@ namespace JLAC10SearchLib.Tests
 		}
 
 		[Fact]
-		public void L5_MasterVersion_IsTheVersionRowsText()
+		public void MasterVersion_IsTheVersionRowsText()
 		{
 			Assert.Equal("サンプル 2026.12", Loaded().GetJLAC10MasterVersion());
 		}
 
 		[Fact]
-		public void L6_LastErrorCode_IsClearedByTheNextCall()
+		public void LastErrorCode_IsClearedByTheNextCall()
 		{
 			JLAC10Logic logic = Loaded();
 			logic.JLAC10Search("zzz");
@@ -86,7 +86,7 @@ namespace JLAC10SearchLib.Tests
 		}
 
 		[Fact]
-		public void L7_Utility_NormalizesEscapesAndRecognizesRomanNumerals()
+		public void Utility_NormalizesEscapesAndRecognizesRomanNumerals()
 		{
 			Assert.Equal("ast ｸﾞﾙｺｰｽ gｰgt", JLAC10Utility.ConvAllForJLAC10(" ＡＳＴ　ぐるこーす γ－GT "));
 			Assert.Equal("ーーーーー", JLAC10Utility.ConvHyphen("-ｰ―‐－"));

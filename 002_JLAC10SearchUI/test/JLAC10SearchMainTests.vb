@@ -1,5 +1,5 @@
 ''' <summary>
-''' 検索画面の各ジョブ(U1-U14)を、出荷している ini とサンプルマスターで、プログラムと同じフォームを通して確かめる。
+''' 検索画面の各機能を、出荷している ini とサンプルマスターで、プログラムと同じフォームを通して確かめる。
 ''' モジュールの共有変数を使うので、テストは 1 つのクラスで順に走らせる。
 ''' </summary>
 Public Class JLAC10SearchMainTests
@@ -87,7 +87,7 @@ Public Class JLAC10SearchMainTests
     End Function
 
     <Fact>
-    Public Sub U1_Start_SetsTheWindowUpFromTheIniAndShowsTheMasterVersion()
+    Public Sub Start_SetsTheWindowUpFromTheIniAndShowsTheMasterVersion()
         Dim splash As New JLAC10Search_Splash
         splash.Show()
         splash.Close()
@@ -107,7 +107,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U1_MissingIniOrMasterFile_ShowsTheMessageAndClosesTheWindow()
+    Public Sub MissingIniOrMasterFile_ShowsTheMessageAndClosesTheWindow()
         Dim ini As String = Path.Combine(m_Dir, "JLAC10UI.ini")
         Dim original As String = File.ReadAllText(ini)
         Dim main As JLAC10Search_Main = Nothing
@@ -127,7 +127,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U2_SearchByEnterAndByButton_ListsRowsWithAlternatingColours()
+    Public Sub SearchByEnterAndByButton_ListsRowsWithAlternatingColours()
         Dim main As JLAC10Search_Main = Started()
         Search(main, "ぐるこーす")
         Assert.Equal({"3D010", "3D010", "3D010"}, Column(main.ListViewSearchResult, 0))
@@ -146,7 +146,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U2_KeywordChecks_EmptyAndTooManyKeywords()
+    Public Sub KeywordChecks_EmptyAndTooManyKeywords()
         Dim main As JLAC10Search_Main = Started()
         Search(main, "ast")
         Assert.Equal({"検索キーワードを入力してください。"}, Messages(Sub() Search(main, "  　")).ToArray())
@@ -159,7 +159,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U2_ResultCap_ListsOnlyTheFirstRowsAndSaysSo()
+    Public Sub ResultCap_ListsOnlyTheFirstRowsAndSaysSo()
         Dim main As JLAC10Search_Main = Started()
         JLAC10SearchUICommon.g_INI_File("最大検索件数") = "2"
         Search(main, "*")
@@ -168,7 +168,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U3_SelectingARow_FillsTheIndexListAndAllSixteenDetailBoxes()
+    Public Sub SelectingARow_FillsTheIndexListAndAllSixteenDetailBoxes()
         Dim main As JLAC10Search_Main = Started()
         Search(main, "グルコース")
         SelectRow(main, 1)
@@ -192,7 +192,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U4_HeaderClick_SortsAscendingThenDescendingAndRecolours()
+    Public Sub HeaderClick_SortsAscendingThenDescendingAndRecolours()
         Dim main As JLAC10Search_Main = Started()
         Search(main, "*")
         Raise(main.ListViewSearchResult, "OnColumnClick", New ColumnClickEventArgs(5))
@@ -210,7 +210,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U5_ContextMenuCopy_PutsTheRowsSixVisibleValuesOnTheClipboard()
+    Public Sub ContextMenuCopy_PutsTheRowsSixVisibleValuesOnTheClipboard()
         Dim main As JLAC10Search_Main = Started()
         Search(main, "crp")
         SelectRow(main, 0)
@@ -219,7 +219,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U6_Tooltips_ShowTheNameColumnAndTheIndexTerm()
+    Public Sub Tooltips_ShowTheNameColumnAndTheIndexTerm()
         Dim main As JLAC10Search_Main = Started()
         Search(main, "crp")
         SelectRow(main, 0)
@@ -237,7 +237,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U7_KeywordAndDetailBoxes_SelectAllOnTheFirstClickOnly()
+    Public Sub KeywordAndDetailBoxes_SelectAllOnTheFirstClickOnly()
         Dim main As JLAC10Search_Main = Started()
         Search(main, "crp")
         SelectRow(main, 0)
@@ -255,7 +255,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U8_CsvOut_WritesTheFileWithCsvAddedAndRefusesWithNoResult()
+    Public Sub CsvOut_WritesTheFileWithCsvAddedAndRefusesWithNoResult()
         Dim main As JLAC10Search_Main = Started()
         Assert.Equal({"出力する検索結果がありません。"}, SaveCsv(main, "unused").ToArray())
         Search(main, "ast")
@@ -286,14 +286,14 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U9_MenuExit_ClosesTheWindow()
+    Public Sub MenuExit_ClosesTheWindow()
         Dim main As JLAC10Search_Main = Started()
         main.MenuItemExit.PerformClick()
         Assert.True(main.IsDisposed)
     End Sub
 
     <Fact>
-    Public Sub U10_CtrlCAndCtrlV_CopyAndPasteInTheFocusedTextBox()
+    Public Sub CtrlCAndCtrlV_CopyAndPasteInTheFocusedTextBox()
         Dim main As JLAC10Search_Main = Started()
         Dim box As TextBox = main.TextBoxSearchKeyword
         ' キー入力と同じく、フォーカスのあるテキストボックスから Ctrl+C / Ctrl+V をショートカット処理に渡す
@@ -312,7 +312,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U11_Version_ShowsTheAboutDialogWithTheIniTexts()
+    Public Sub Version_ShowsTheAboutDialogWithTheIniTexts()
         Dim main As JLAC10Search_Main = Started()
         Dim shown As String() = Nothing
         WithModal(Sub() main.MenuItemVersion.PerformClick(),
@@ -325,7 +325,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U12_Help_StartsTheOpenerOnTheHelpFile()
+    Public Sub Help_StartsTheOpenerOnTheHelpFile()
         Dim bin As String = Path.Combine(Path.GetTempPath(), "jlac10_" & Guid.NewGuid().ToString("N"))
         Dim opened As String = Path.Combine(bin, "opened.txt")
         Directory.CreateDirectory(bin)
@@ -355,7 +355,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U13_CopyButton_PutsTheDetailAreaOnTheClipboardAsLabelValueLines()
+    Public Sub CopyButton_PutsTheDetailAreaOnTheClipboardAsLabelValueLines()
         Dim main As JLAC10Search_Main = Started()
         Search(main, "crp")
         SelectRow(main, 0)
@@ -373,7 +373,7 @@ Public Class JLAC10SearchMainTests
     End Sub
 
     <Fact>
-    Public Sub U14_ShowMessage_UsesTheSettingsTextForACodeAndAPlainTextAsItIs()
+    Public Sub ShowMessage_UsesTheSettingsTextForACodeAndAPlainTextAsItIs()
         Assert.Equal({"検索キーワードは5個までにしてください。", "読み込めません {0}"},
                      Messages(Sub()
                                   ShowMessage("UE10003", "5")
